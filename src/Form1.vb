@@ -623,7 +623,7 @@ Public Class Form1
             endIndex = endOfVis
 
             'Proceed
-            Do While Me.RichTextBox1.Text.IndexOf(sucheNach, endIndex) >= startIndex
+            Do While Me.RichTextBox1.Text.IndexOf(sucheNach, startIndex) >= 0 AndAlso Me.RichTextBox1.Text.IndexOf(sucheNach, startIndex) <= endIndex
 
                 Me.RichTextBox1.SelectionStart = Me.RichTextBox1.Text.IndexOf(sucheNach, startIndex)
                 Me.RichTextBox1.SelectionLength = sucheNach.Length
