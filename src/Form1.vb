@@ -96,6 +96,7 @@ Public Class Form1
                 Exit While
             End If
         End While
+        reader.Close()
     End Sub
 
     ''' <summary>
@@ -128,8 +129,7 @@ Public Class Form1
     Private Sub SpeichernToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeichernToolStripMenuItem.Click
 
         SaveFileDialog1.Filter = "txt(*.txt)| *.txt"
-        SaveFileDialog1.ShowDialog()
-        If Not SaveFileDialog1.FileName = "" Then
+        If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK And Not SaveFileDialog1.FileName = "" Then
             ' OpenMode.Output overwrites an existing file. PrintLine appends a line break after
             ' the text.
             FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
@@ -149,7 +149,8 @@ Public Class Form1
         If Command.Length > 2 Then
             fName = Mid(Command.ToString, 2, Len(Command.ToString) - 2)
             Dim reader As New System.IO.StreamReader(fName)
-            RichTextBox1.Text = System.IO.File.ReadAllText(fName)
+            RichTextBox1.Text = System.IO.File.ReadAllText(fName, System.Text.Encoding.Default)
+            reader.Close()
 
         End If
 
@@ -190,7 +191,7 @@ Public Class Form1
 
         Suchtext = txtMarking.Text
 
-        Do While RichTextBox1.Text.IndexOf(Suchtext, start) >= 0
+        Do While Suchtext <> "" AndAlso RichTextBox1.Text.IndexOf(Suchtext, start) >= 0
 
             RichTextBox1.SelectionStart = RichTextBox1.Text.IndexOf(Suchtext, start)
             RichTextBox1.SelectionLength = Suchtext.Length
@@ -227,7 +228,7 @@ Public Class Form1
         FileClose(1)
 
         fs1 = New IO.FileStream(dateiname, IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite)
-        reader = New System.IO.StreamReader(fs1)
+        reader = New System.IO.StreamReader(fs1, System.Text.Encoding.Default)
         reader.BaseStream.Seek(0, IO.SeekOrigin.Begin)
         Do While reader.Peek() > -1
             ListBox1.Items.Add(reader.ReadLine())
@@ -306,7 +307,7 @@ Public Class Form1
 
 
         fs1 = New IO.FileStream(dateiname, IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite)
-        reader = New System.IO.StreamReader(fs1)
+        reader = New System.IO.StreamReader(fs1, System.Text.Encoding.Default)
         reader.BaseStream.Seek(0, IO.SeekOrigin.Begin)
         Do While reader.Peek() > -1
             ListBox1.Items.Add(reader.ReadLine())
@@ -397,13 +398,12 @@ Public Class Form1
 
     Private Sub SpeichernToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpeichernToolStripMenuItem3.Click
         SaveFileDialog1.Filter = "txt(*.txt)| *.txt"
-        SaveFileDialog1.ShowDialog()
-        If Not SaveFileDialog1.FileName = "" Then
+        If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK And Not SaveFileDialog1.FileName = "" Then
             FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
             PrintLine(1, RichTextBox1.Text)
             FileClose(1)
+            lblStatus.Text = "Datei wurde gespeichert"
         End If
-        lblStatus.Text = "Datei wurde gespeichert"
 
     End Sub
 
@@ -440,7 +440,8 @@ Public Class Form1
                     ' Hier wird die Datei bearbeitet
                     Me.Text = .FileName
                     Dim reader As New System.IO.StreamReader(.FileName)
-                    RichTextBox1.Text = System.IO.File.ReadAllText(.FileName)
+                    RichTextBox1.Text = System.IO.File.ReadAllText(.FileName, System.Text.Encoding.Default)
+                    reader.Close()
                     myStream.Close()
                 End If
             End If
@@ -527,7 +528,7 @@ Public Class Form1
         FileClose(1)
 
         fs1 = New IO.FileStream(dateiname, IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite)
-        reader = New System.IO.StreamReader(fs1)
+        reader = New System.IO.StreamReader(fs1, System.Text.Encoding.Default)
         reader.BaseStream.Seek(0, IO.SeekOrigin.Begin)
         Do While reader.Peek() > -1
             ListBox1.Items.Add(reader.ReadLine())
@@ -733,8 +734,8 @@ Public Class Form1
 
             i = .GetCharIndexFromPosition(pos)
 
-            ' GetCharIndexFromPosition is 0-based and Mid is 1-based, so both scans start one
-            ' character left of the hit character.
+            ' GetCharIndexFromPosition is 0-based and Mid is 1-based, so the backward scan starts
+            ' one character left of the hit character and the forward scan on it.
             If i > 0 Then
 
                 For e = i To 1 Step -1
@@ -765,17 +766,17 @@ Public Class Form1
                     End If
                 Next
 
-                ' The forward scan stops at the next space, the next CR or the last character. i
+                ' The forward scan stops at the next space, CR, LF or the last character. i
                 ' becomes one past that point, so i - s is the length to cut.
-                For e = i To Len(text)
-                    If Mid(text, e, 1) = " " Or Mid(text, e, 1) = Chr(13) Or e = Len(text) Then
+                For e = i + 1 To Len(text)
+                    If Mid(text, e, 1) = " " Or Mid(text, e, 1) = Chr(13) Or Mid(text, e, 1) = Chr(10) Or e = Len(text) Then
                         i = e + 1
                         Exit For
                     End If
                 Next
                 ' If i is less than s, no range is found and the function returns "".
                 If Not i < s Then
-                    GetWordUnderMouse = Trim(Mid(text, s, i - s))
+                    GetWordUnderMouse = Mid(text, s, i - s).Trim()
                 End If
             End If
         End With
@@ -813,7 +814,7 @@ Public Class Form1
 
 
         fs1 = New IO.FileStream(dateiname, IO.FileMode.OpenOrCreate, IO.FileAccess.ReadWrite)
-        reader = New System.IO.StreamReader(fs1)
+        reader = New System.IO.StreamReader(fs1, System.Text.Encoding.Default)
         reader.BaseStream.Seek(0, IO.SeekOrigin.Begin)
         Do While reader.Peek() > -1
             l.Add(reader.ReadLine())

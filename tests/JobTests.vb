@@ -26,6 +26,7 @@ Public Class JobTests
     <Test> Sub J02_OpensTheFileGivenOnTheCommandLine()
         Dim path = Environment.GetCommandLineArgs()(1).Trim(""""c)
         Assert.That(Start().RichTextBox1.Text, [Is].EqualTo(IO.File.ReadAllText(path)))
+        IO.File.Open(path, IO.FileMode.Open, IO.FileAccess.ReadWrite).Close()
     End Sub
 
     <Test> Sub J03_OpenMenuLoadsFileFromTheStartFolder()
@@ -38,6 +39,7 @@ Public Class JobTests
         Assert.That(f.ToolStripStatusLabel1.Text, [Is].EqualTo("open.txt"))
         Assert.That(f.Text, [Is].EqualTo(IO.Path.Combine(Folder, "open.txt")))
         Assert.That(f.lblStartVerz.Text, [Is].EqualTo(Folder))
+        IO.File.WriteAllText(IO.Path.Combine(Folder, "open.txt"), "frei")
     End Sub
 
     <Test> Sub J04_SaveFromMenuAndContextMenu()
@@ -50,6 +52,14 @@ Public Class JobTests
         Answer(IO.Path.Combine(Folder, "kontext.txt"))
         f.SpeichernToolStripMenuItem.PerformClick()
         Assert.That(IO.File.ReadAllText(IO.Path.Combine(Folder, "kontext.txt")), [Is].EqualTo("gespeichert" & vbCrLf))
+        f.RichTextBox1.Text = "verworfen"
+        f.lblStatus.Text = ""
+        For Each item In {f.SpeichernToolStripMenuItem, f.SpeichernToolStripMenuItem3}
+            WhenShown(Sub() Form.ActiveForm.CancelButton.PerformClick())
+            item.PerformClick()
+        Next
+        Assert.That(IO.File.ReadAllText(IO.Path.Combine(Folder, "kontext.txt")), [Is].EqualTo("gespeichert" & vbCrLf))
+        Assert.That(f.lblStatus.Text, [Is].Empty)
     End Sub
 
     <Test> Sub J05_ExitSavesOptionsForTheNextStart()
@@ -81,7 +91,7 @@ Public Class JobTests
         Assert.That(f.GroupMark.Visible, [Is].False)
     End Sub
 
-    <Test> Sub J07_MarkColoursAndUnderlinesEveryOccurrence()
+    <Test, Timeout(10000)> Sub J07_MarkColoursAndUnderlinesEveryOccurrence()
         Dim f = Start()
         f.RichTextBox1.Text = "der a der"
         f.cmdSearch.PerformClick()
@@ -93,6 +103,10 @@ Public Class JobTests
         Next
         Assert.That(ColorAt(f, 4, 1), [Is].Not.EqualTo(Color.Red.ToArgb()))
         Assert.That(f.GroupMark.Visible, [Is].False)
+        f.cmdSearch.PerformClick()
+        f.txtMarking.Text = ""
+        f.cmdMarkNow.PerformClick()
+        Assert.That(ColorAt(f, 0, 3), [Is].Not.EqualTo(Color.Red.ToArgb()))
     End Sub
 
     <Test> Sub J08_ReplaceEveryOccurrence()

@@ -102,11 +102,13 @@ Public Class RuleTests
         Assert.That(f.txtErklaer.Visible, [Is].False)
     End Sub
 
-    <Test> Sub GetWordUnderMouse_AtALineStartAndAtTheFirstCharacter()
+    <Test> Sub GetWordUnderMouse_AtALineStartAndEnd_AndAtTheFirstCharacter()
         Dim f = Start()
         f.RichTextBox1.Text = "ab" & vbLf & "cd ef"
         Dim p = f.RichTextBox1.GetPositionFromCharIndex(3)
         Assert.That(f.GetWordUnderMouse(f.RichTextBox1, p.X + 1, p.Y + 3), [Is].EqualTo("cd"))
+        p = f.RichTextBox1.GetPositionFromCharIndex(1)
+        Assert.That(f.GetWordUnderMouse(f.RichTextBox1, p.X + 1, p.Y + 3), [Is].EqualTo("ab"))
         Assert.That(f.GetWordUnderMouse(f.RichTextBox1, 1, 1), [Is].Empty)
     End Sub
 End Class
