@@ -21,7 +21,7 @@ Public Class Form1
 
         Dim line As Integer
         ' Converts the 1-based line number to a 0-based line index.
-        line = CDbl(CStr(s)) - 1
+        line = s - 1
 
         With Me.RichTextBox1
             Start = .GetFirstCharIndexFromLine(line)
@@ -147,10 +147,8 @@ Public Class Form1
         ' off, e.g. "C:\a.txt" with its quotes becomes C:\a.txt. Length must exceed 2 to leave at
         ' least one character.
         If Command.Length > 2 Then
-            fName = Mid(Command.ToString, 2, Len(Command.ToString) - 2)
-            Dim reader As New System.IO.StreamReader(fName)
+            fName = Mid(Command, 2, Len(Command) - 2)
             RichTextBox1.Text = System.IO.File.ReadAllText(fName, System.Text.Encoding.Default)
-            reader.Close()
 
         End If
 
@@ -439,9 +437,7 @@ Public Class Form1
                 If Not (myStream Is Nothing) Then
                     ' Hier wird die Datei bearbeitet
                     Me.Text = .FileName
-                    Dim reader As New System.IO.StreamReader(.FileName)
                     RichTextBox1.Text = System.IO.File.ReadAllText(.FileName, System.Text.Encoding.Default)
-                    reader.Close()
                     myStream.Close()
                 End If
             End If
